@@ -1,0 +1,55 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimerDisplay As System.Windows.Forms.Timer
+    Friend WithEvents MnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitTesla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitGauss As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitAmperePerMeter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitOersted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuExtras As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MnuSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHelp As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFileNewList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFileOpenList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuExtrasTimer As ToolStripMenuItem
+    Friend WithEvents MnuSettingsFilter As ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents StatusLabelFilter As ToolStripStatusLabel
+    Friend WithEvents MnuHelpAbout As ToolStripMenuItem
+    Friend WithEvents MnuSettingsZero As ToolStripMenuItem
+    Friend WithEvents MnuSettingsRelative As ToolStripMenuItem
+    Friend WithEvents MnuFileSaveList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents MnuEditCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEditCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEditPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitAmperePerCentimeter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSettingsSampling As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSampling4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSampling6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSampling8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSampling10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSampling12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSampling16a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuEditShowList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuRangeAuto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SepRange As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TimerList As System.Windows.Forms.Timer
+    Friend WithEvents ButtonFileNewList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ButtonFileOpenList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ButtonFileSaveList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ButtonEditShowList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ButtonEditCut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ButtonEditCopy As System.Windows.Forms.ToolStripButton
+End Class
