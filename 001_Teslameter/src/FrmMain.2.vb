@@ -12,7 +12,7 @@ Partial Public Class FrmMain
 
     Private WithEvents device As FH52
 
-    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not demo Then
             device = New TalleRia.FH52 'Connect to instrument
             ' Each retry disposes the failed instance before creating a new one, so only one FH52
@@ -48,12 +48,12 @@ Partial Public Class FrmMain
         InitializeStatus()
     End Sub
 
-    Private Sub Main_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Main_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         'Form is now completely rendered; change language
         Methods.SetLanguageTexts(Me, My.Settings.Language)
     End Sub
 
-    Private Sub Main_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Main_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Integer centring on the outer form width. Example: Width 800 and a group 600 wide give
         ' Left 100.
         GroupList.Left = (Me.Width - Me.GroupList.Width) \ 2
@@ -173,10 +173,10 @@ Partial Public Class FrmMain
         End If
         Me.StatusLabelLimit.Visible = device.Limit
         If Me.StatusLabelLimit.Visible Then
-            ' Separate mode compares the signed value; the other mode compares the magnitude.
+            ' Signed mode compares the signed value; the other mode compares the magnitude.
             ' Example: Tesla -0.5, LimitLow 0.1, LimitHigh 1 gives Low here but OK below, since
             ' |-0.5| = 0.5. A value equal to a limit counts as OK.
-            If device.LimitMode = LimitModes.Separate Then
+            If device.LimitMode = LimitModes.Signed Then
                 If device.Tesla > device.LimitHigh Then
                     Me.StatusLabelLimit.Text = My.Resources.FormStrings.High
                     Me.LabelDisplay.BackColor = Color.Red
@@ -218,7 +218,7 @@ Partial Public Class FrmMain
         If m = MaxModes.Absolute Then
             Me.LabelAbsoluteValue.Text = device.ToStringMax
         End If
-        If m = MaxModes.Max_Min Then
+        If m = MaxModes.MaxMin Then
             Me.LabelMax.Visible = True
             Me.LabelMin.Visible = True
             Me.LabelMaxMin.Visible = True
@@ -237,7 +237,7 @@ Partial Public Class FrmMain
             Me.LabelMaxMinValue.Visible = False
         End If
         ' Reset is offered for any max mode except None.
-        Me.ButtonReset.Visible = m <> MaxModes.None
+        Me.ButtonReset.Visible = m <> MaxModes.Disabled
         device.ResumeRead(False)
     End Sub
 
@@ -250,16 +250,16 @@ Partial Public Class FrmMain
                 text = "G"
             Case Units.Oersted
                 text = "Oe"
-            Case Units.APerM
+            Case Units.AmperePerMeter
                 text = "A/m"
-            Case Units.APerCm
+            Case Units.AmperePerCentimeter
                 text = "A/cm"
             Case Else
                 text = ""
         End Select
         Dim fvalue As Single
         Select Case prefix
-            Case Prefixes.Micro
+            Case Prefixes.mikro
                 text = "µ" & text
                 fvalue *= 1000000
             Case Prefixes.Milli
@@ -371,8 +371,8 @@ Partial Public Class FrmMain
         Dim u As Units = device.Unit
         MnuUnitTesla.Checked = u = Units.Tesla
         MnuUnitGauss.Checked = u = Units.Gauss
-        MnuUnitAmperePerMeter.Checked = u = Units.APerM
-        MnuUnitAmperePerCentimeter.Checked = u = Units.APerCm
+        MnuUnitAmperePerMeter.Checked = u = Units.AmperePerMeter
+        MnuUnitAmperePerCentimeter.Checked = u = Units.AmperePerCentimeter
         MnuUnitOersted.Checked = u = Units.Oersted
     End Sub
 
@@ -386,11 +386,11 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub MnuUnitAmperePerMeter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuUnitAmperePerMeter.Click
-        device.Unit = Units.APerM
+        device.Unit = Units.AmperePerMeter
     End Sub
 
     Private Sub MnuUnitAmperePerCentimeter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuUnitAmperePerCentimeter.Click
-        device.Unit = Units.APerCm
+        device.Unit = Units.AmperePerCentimeter
     End Sub
 
     Private Sub MnuUnitOersted_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuUnitOersted.Click

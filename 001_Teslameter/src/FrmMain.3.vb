@@ -192,12 +192,12 @@ Partial Public Class FrmMain
         Dim sample As TalleRia.FH52.SamplingRates = device.SamplingRate
 
         ' Only the entry matching the device's current rate ends up checked.
-        MnuSampling4.Checked = sample = SamplingRates.SamplingRate4
-        MnuSampling6.Checked = sample = SamplingRates.SamplingRate6
-        MnuSampling8.Checked = sample = SamplingRates.SamplingRate8
-        MnuSampling10.Checked = sample = SamplingRates.SamplingRate10
-        MnuSampling12.Checked = sample = SamplingRates.SamplingRate12
-        MnuSampling16a.Checked = sample = SamplingRates.SamplingRate16a
+        MnuSampling4.Checked = sample = SamplingRates.Rate4Hz17
+        MnuSampling6.Checked = sample = SamplingRates.Rate6Hz25
+        MnuSampling8.Checked = sample = SamplingRates.Rate8Hz33
+        MnuSampling10.Checked = sample = SamplingRates.Rate10Hz
+        MnuSampling12.Checked = sample = SamplingRates.Rate12Hz5
+        MnuSampling16a.Checked = sample = SamplingRates.Rate16Hz7
 
     End Sub
 
@@ -212,12 +212,12 @@ Partial Public Class FrmMain
         ' The mapping depends on the item names' suffixes. All six checks run, so the suffixes
         ' must stay distinct enough that no name ends with two of them; "MnuSampling16a" ends with
         ' "16a" only.
-        If sender_item.Name.EndsWith("4") Then device.SamplingRate = SamplingRates.SamplingRate4
-        If sender_item.Name.EndsWith("6") Then device.SamplingRate = SamplingRates.SamplingRate6
-        If sender_item.Name.EndsWith("8") Then device.SamplingRate = SamplingRates.SamplingRate8
-        If sender_item.Name.EndsWith("10") Then device.SamplingRate = SamplingRates.SamplingRate10
-        If sender_item.Name.EndsWith("12") Then device.SamplingRate = SamplingRates.SamplingRate12
-        If sender_item.Name.EndsWith("16a") Then device.SamplingRate = SamplingRates.SamplingRate16a
+        If sender_item.Name.EndsWith("4") Then device.SamplingRate = SamplingRates.Rate4Hz17
+        If sender_item.Name.EndsWith("6") Then device.SamplingRate = SamplingRates.Rate6Hz25
+        If sender_item.Name.EndsWith("8") Then device.SamplingRate = SamplingRates.Rate8Hz33
+        If sender_item.Name.EndsWith("10") Then device.SamplingRate = SamplingRates.Rate10Hz
+        If sender_item.Name.EndsWith("12") Then device.SamplingRate = SamplingRates.Rate12Hz5
+        If sender_item.Name.EndsWith("16a") Then device.SamplingRate = SamplingRates.Rate16Hz7
 
     End Sub
 
@@ -313,7 +313,7 @@ Partial Public Class FrmMain
 
             dialog.CheckLimit.Checked = device.Limit
             ' Assigning by index requires the combo to already hold at least two items. Index 0
-            ' means absolute and index 1 means symmetric, matching the write-back below.
+            ' means absolute and index 1 means signed, matching the write-back below.
             dialog.ComboLimitMode.Items(0) = My.Resources.FormStrings.LimitAbsolute
             dialog.ComboLimitMode.Items(1) = "+/-"
             If device.LimitMode = LimitModes.[Absolute] Then
@@ -349,11 +349,11 @@ Partial Public Class FrmMain
             If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 device.Limit = dialog.CheckLimit.Checked
-                ' Any index other than 0 is stored as symmetric.
+                ' Any index other than 0 is stored as signed.
                 If dialog.ComboLimitMode.SelectedIndex = 0 Then
                     device.LimitMode = LimitModes.[Absolute]
                 Else
-                    device.LimitMode = LimitModes.[Symmetric]
+                    device.LimitMode = LimitModes.[Signed]
                 End If
 
                 ' As in the relative dialog, the unit string selects the conversion. kA/m entries
@@ -413,11 +413,11 @@ Partial Public Class FrmMain
                     Case 0
                         device.Language = Languages.English
                     Case 1
-                        device.Language = Languages.Deutsch
+                        device.Language = Languages.German
                     Case 2
-                        device.Language = Languages.Francais
+                        device.Language = Languages.French
                     Case 3
-                        device.Language = Languages.Espanol
+                        device.Language = Languages.Spanish
                 End Select
 
             Else

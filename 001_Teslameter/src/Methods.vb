@@ -39,6 +39,15 @@ Module Methods
     End Function
 
     ''' <summary>
+    ''' Hilfekommandos für GetHelp.
+    ''' </summary>
+    Friend Enum HelpMode
+        Content = 0
+        Index = 1
+        Search = 2
+    End Enum
+
+    ''' <summary>
     ''' Wird eine Schaltfläche benutzt, wird eine Hilfe-Datei aufgerufen.
     ''' </summary>
     ''' <param name="sender">Hilfe aufrufendes Element</param>
