@@ -117,6 +117,12 @@ Friend Module Meter
         Close(main)
     End Sub
 
+    ''' <summary>The bytes that FH52 last sent to the meter's LCD, as the stand-in keeps them.</summary>
+    Friend Function Lcd(meter As FH52) As Byte()
+        Dim device = GetType(FH52).GetField("_device", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(meter)
+        Return DirectCast(device.GetType().GetField("lcdText", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(device), Byte())
+    End Function
+
     ''' <summary>A control of the max panel, which the window keeps private.</summary>
     Friend Function MaxLabel(form As FrmMain, name As String) As Control
         Return form.TableLayoutPanel1.Controls("PanelMax").Controls(name)
