@@ -236,7 +236,7 @@ Partial Public Class FrmMain
             Me.LabelMinValue.Visible = False
             Me.LabelMaxMinValue.Visible = False
         End If
-        ' Reset is offered for any max mode except None.
+        ' Reset is offered for any max mode except Disabled.
         Me.ButtonReset.Visible = m <> MaxModes.Disabled
         device.ResumeRead(False)
     End Sub
