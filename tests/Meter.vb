@@ -97,7 +97,7 @@ Friend Module Meter
     ''' </summary>
     Friend Sub AnswerMessage(button As String, Optional seen As Action(Of String) = Nothing)
         Answer(Of Form)(Sub(box)
-                            If seen IsNot Nothing Then seen(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                            If seen IsNot Nothing Then seen(CStr(Hidden(box, "msgbox_text")))
                             box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
                         End Sub, Function(box) box.GetType().Name = "MessageBoxForm")
     End Sub
@@ -119,8 +119,12 @@ Friend Module Meter
 
     ''' <summary>The bytes that FH52 last sent to the meter's LCD, as the stand-in keeps them.</summary>
     Friend Function Lcd(meter As FH52) As Byte()
-        Dim device = GetType(FH52).GetField("_device", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(meter)
-        Return DirectCast(device.GetType().GetField("lcdText", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(device), Byte())
+        Return DirectCast(Hidden(Hidden(meter, "_device"), "lcdText"), Byte())
+    End Function
+
+    ''' <summary>The private field name of target, which no public member shows.</summary>
+    Friend Function Hidden(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
     ''' <summary>A control of the max panel, which the window keeps private.</summary>

@@ -14,7 +14,7 @@ Public Class ProgramTests
 
     ''' <summary>The meter that the window shows, as the window holds it.</summary>
     Private Function Shown() As FH52
-        Return DirectCast(GetType(FrmMain).GetField("_device", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), FH52)
+        Return DirectCast(Hidden(form, "_device"), FH52)
     End Function
 
     <Fact>
@@ -125,7 +125,7 @@ Public Class ProgramTests
         NextTick(form)
         Assert.Equal("+0.000 mT", form.LabelDisplay.Text)
         Probes("0.0223456")
-        Dim zero = DirectCast(GetType(FrmMain).GetField("_ButtonZero", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), Button)
+        Dim zero = Hidden(form, "_ButtonZero")
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(zero, {EventArgs.Empty})
         NextTick(form)
         Assert.Equal("+0.000 mT", form.LabelDisplay.Text)
