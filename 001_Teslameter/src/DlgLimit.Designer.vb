@@ -349,7 +349,6 @@ Partial Class DlgLimit
 		'
 		'ButtonCancel
 		'
-		Me.ButtonCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.ButtonCancel.BackColor = System.Drawing.SystemColors.Control
 		Me.ButtonCancel.Cursor = System.Windows.Forms.Cursors.Default
 		Me.ButtonCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
@@ -363,7 +362,6 @@ Partial Class DlgLimit
 		'
 		'ButtonOk
 		'
-		Me.ButtonOk.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.ButtonOk.BackColor = System.Drawing.SystemColors.Control
 		Me.ButtonOk.Cursor = System.Windows.Forms.Cursors.Default
 		Me.ButtonOk.ForeColor = System.Drawing.SystemColors.ControlText

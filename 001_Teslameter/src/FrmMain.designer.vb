@@ -1011,6 +1011,7 @@ Partial Class FrmMain
         Me.LabelMaxMinValue.Size = New System.Drawing.Size(19, 18)
         Me.LabelMaxMinValue.TabIndex = 7
         Me.LabelMaxMinValue.Text = "   " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.LabelMaxMinValue.UseCompatibleTextRendering = True
         '
         'LabelMinValue
         '
@@ -1024,6 +1025,7 @@ Partial Class FrmMain
         Me.LabelMinValue.Size = New System.Drawing.Size(19, 18)
         Me.LabelMinValue.TabIndex = 6
         Me.LabelMinValue.Text = "   "
+        Me.LabelMinValue.UseCompatibleTextRendering = True
         '
         'LabelMaxMin
         '
@@ -1059,6 +1061,7 @@ Partial Class FrmMain
         Me.LabelMaxValue.Size = New System.Drawing.Size(19, 18)
         Me.LabelMaxValue.TabIndex = 3
         Me.LabelMaxValue.Text = "   "
+        Me.LabelMaxValue.UseCompatibleTextRendering = True
         '
         'LabelMax
         '
@@ -1083,6 +1086,7 @@ Partial Class FrmMain
         Me.LabelAbsoluteValue.Size = New System.Drawing.Size(19, 18)
         Me.LabelAbsoluteValue.TabIndex = 1
         Me.LabelAbsoluteValue.Text = "   "
+        Me.LabelAbsoluteValue.UseCompatibleTextRendering = True
         '
         'LabelAbsolute
         '
