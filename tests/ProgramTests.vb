@@ -325,11 +325,16 @@ Public Class ProgramTests
     <Fact>
     Public Sub Job13_TheTimerLogsReadingsIntoTheList()
         form = Open("0.0123456")
+        Dim results As New List(Of DialogResult)
         Answer(Of DlgTimer)(Sub(dialog)
-                                dialog.TextTimer.Text = "2"
-                                dialog.AcceptButton.PerformClick()
+                                For Each seconds In {"70", "0", "2"}
+                                    dialog.TextTimer.Text = seconds
+                                    dialog.AcceptButton.PerformClick()
+                                    results.Add(dialog.DialogResult)
+                                Next
                             End Sub)
         form.ButtonOptionsTimer.PerformClick()
+        Assert.Equal(New DialogResult() {DialogResult.None, DialogResult.None, DialogResult.OK}, results.ToArray())
         Assert.Equal(2000, form.TimerList.Interval)
         form.MnuExtrasTimerStart.PerformClick()
         Assert.True(form.GroupList.Visible)

@@ -45,6 +45,8 @@ Public Class RuleTests
     Public Sub ToTeslaUndoesEachConversion()
         Using meter As New FH52()
             For Each tesla In {0.0123, -1.5}
+                Assert.Equal(tesla, meter.ToTesla(tesla, FH52.Units.Tesla))
+                Assert.Equal(CSng(tesla), meter.ToTesla(CSng(tesla), FH52.Units.Tesla))
                 Assert.Equal(tesla, meter.ToTesla(meter.ToGauss(tesla), FH52.Units.Gauss), 9)
                 Assert.Equal(tesla, meter.ToTesla(meter.ToOersted(tesla), FH52.Units.Oersted), 9)
                 Assert.Equal(tesla, meter.ToTesla(meter.ToAmperePerMeter(tesla), FH52.Units.AmperePerMeter), 9)

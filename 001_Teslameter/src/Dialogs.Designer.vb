@@ -185,7 +185,7 @@ Partial Class DlgTimer
         'ButtonOk
         '
         Me.ButtonOk.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ButtonOk.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.ButtonOk.DialogResult = System.Windows.Forms.DialogResult.None
         Me.ButtonOk.Location = New System.Drawing.Point(145, 12)
         Me.ButtonOk.Name = "OK_Button"
         Me.ButtonOk.Size = New System.Drawing.Size(67, 23)

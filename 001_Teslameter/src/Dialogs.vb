@@ -95,9 +95,12 @@ Public Class DlgTimer
     End Sub
 
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOk.Click
-        ' The setting holds milliseconds, so 2.5 s is stored as 2500; above 65.535 s CUShort
-        ' overflows.
-        My.Settings.TimerInterval = CUShort(Methods.ToSingle(TextTimer.Text) * 1000)
+        ' The setting holds milliseconds, so 2.5 s is stored as 2500. An interval below 1 ms or
+        ' above 65.535 s fits no timer or no setting: it is rejected, and as ButtonOk has no
+        ' DialogResult of its own, the dialog stays open.
+        Dim interval As Double = Math.Round(Methods.ToSingle(TextTimer.Text) * 1000.0)
+        If interval < 1 Or interval > UShort.MaxValue Then Exit Sub
+        My.Settings.TimerInterval = CUShort(interval)
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 

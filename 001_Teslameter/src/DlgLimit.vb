@@ -100,6 +100,8 @@ Friend Class DlgLimit
                     Return True
                 End If
         End Select
+        ' A value that passes loses the mark of an earlier rejection.
+        Me.ErrorProvider1.SetError(ctrl, "")
         Return False
 
     End Function

@@ -1426,6 +1426,8 @@ Public Class FH52
 
     Public Function ToTesla(ByVal value As Single, ByVal unit As Units) As Single
         Select Case unit
+            Case Units.Tesla
+                Return value
             Case Units.Gauss, Units.Oersted
                 ' Gauss and oersted share the factor 10000, the inverse of ToGauss and ToOersted.
                 Return value / 10000.0!
@@ -1441,6 +1443,8 @@ Public Class FH52
 
     Public Function ToTesla(ByVal value As Double, ByVal unit As Units) As Double
         Select Case unit
+            Case Units.Tesla
+                Return value
             Case Units.Gauss, Units.Oersted
                 Return value / 10000.0
             Case Units.AmperePerMeter
