@@ -25,14 +25,14 @@ Partial Class DlgRelative
         Me.components = New System.ComponentModel.Container()
         Me.ButtonOk = New System.Windows.Forms.Button()
         Me.ButtonCancel = New System.Windows.Forms.Button()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.GroupRelative = New System.Windows.Forms.GroupBox()
         Me.LabelUnit = New System.Windows.Forms.Label()
         Me.CheckRelative = New System.Windows.Forms.CheckBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ButtonCurrent = New System.Windows.Forms.Button()
         Me.TextRelative = New System.Windows.Forms.TextBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LabelRelative = New System.Windows.Forms.Label()
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.GroupBox1.SuspendLayout()
+        Me.GroupRelative.SuspendLayout()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -40,7 +40,7 @@ Partial Class DlgRelative
         '
         Me.ButtonOk.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ButtonOk.Location = New System.Drawing.Point(264, 12)
-        Me.ButtonOk.Name = "ButtonOK"
+        Me.ButtonOk.Name = "ButtonOk"
         Me.ButtonOk.Size = New System.Drawing.Size(67, 23)
         Me.ButtonOk.TabIndex = 0
         Me.ButtonOk.Text = "OK"
@@ -55,18 +55,18 @@ Partial Class DlgRelative
         Me.ButtonCancel.TabIndex = 1
         Me.ButtonCancel.Text = "Abbrechen"
         '
-        'GroupBox1
+        'GroupRelative
         '
-        Me.GroupBox1.Controls.Add(Me.LabelUnit)
-        Me.GroupBox1.Controls.Add(Me.CheckRelative)
-        Me.GroupBox1.Controls.Add(Me.Button1)
-        Me.GroupBox1.Controls.Add(Me.TextRelative)
-        Me.GroupBox1.Controls.Add(Me.Label1)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 12)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(238, 131)
-        Me.GroupBox1.TabIndex = 2
-        Me.GroupBox1.TabStop = False
+        Me.GroupRelative.Controls.Add(Me.LabelUnit)
+        Me.GroupRelative.Controls.Add(Me.CheckRelative)
+        Me.GroupRelative.Controls.Add(Me.ButtonCurrent)
+        Me.GroupRelative.Controls.Add(Me.TextRelative)
+        Me.GroupRelative.Controls.Add(Me.LabelRelative)
+        Me.GroupRelative.Location = New System.Drawing.Point(12, 12)
+        Me.GroupRelative.Name = "GroupRelative"
+        Me.GroupRelative.Size = New System.Drawing.Size(238, 131)
+        Me.GroupRelative.TabIndex = 2
+        Me.GroupRelative.TabStop = False
         '
         'LabelUnit
         '
@@ -87,30 +87,30 @@ Partial Class DlgRelative
         Me.CheckRelative.Text = "CheckBox1"
         Me.CheckRelative.UseVisualStyleBackColor = True
         '
-        'Button1
+        'ButtonCurrent
         '
-        Me.Button1.Location = New System.Drawing.Point(22, 90)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(195, 23)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.ButtonCurrent.Location = New System.Drawing.Point(22, 90)
+        Me.ButtonCurrent.Name = "ButtonCurrent"
+        Me.ButtonCurrent.Size = New System.Drawing.Size(195, 23)
+        Me.ButtonCurrent.TabIndex = 2
+        Me.ButtonCurrent.Text = "Button1"
+        Me.ButtonCurrent.UseVisualStyleBackColor = True
         '
         'TextRelative
         '
         Me.TextRelative.Location = New System.Drawing.Point(101, 53)
-        Me.TextRelative.Name = "TextRelativeValue"
+        Me.TextRelative.Name = "TextRelative"
         Me.TextRelative.Size = New System.Drawing.Size(93, 20)
         Me.TextRelative.TabIndex = 1
         '
-        'Label1
+        'LabelRelative
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(19, 56)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(39, 13)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Label1"
+        Me.LabelRelative.AutoSize = True
+        Me.LabelRelative.Location = New System.Drawing.Point(19, 56)
+        Me.LabelRelative.Name = "LabelRelative"
+        Me.LabelRelative.Size = New System.Drawing.Size(39, 13)
+        Me.LabelRelative.TabIndex = 0
+        Me.LabelRelative.Text = "Label1"
         '
         'ErrorProvider1
         '
@@ -123,7 +123,7 @@ Partial Class DlgRelative
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.ButtonCancel
         Me.ClientSize = New System.Drawing.Size(343, 155)
-        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.GroupRelative)
         Me.Controls.Add(Me.ButtonCancel)
         Me.Controls.Add(Me.ButtonOk)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -133,17 +133,17 @@ Partial Class DlgRelative
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Relative"
-        Me.GroupBox1.ResumeLayout(False)
-        Me.GroupBox1.PerformLayout()
+        Me.GroupRelative.ResumeLayout(False)
+        Me.GroupRelative.PerformLayout()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents ButtonOk As System.Windows.Forms.Button
     Friend WithEvents ButtonCancel As System.Windows.Forms.Button
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GroupRelative As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelRelative As System.Windows.Forms.Label
+    Friend WithEvents ButtonCurrent As System.Windows.Forms.Button
     Friend WithEvents TextRelative As System.Windows.Forms.TextBox
     Friend WithEvents CheckRelative As System.Windows.Forms.CheckBox
     Friend WithEvents LabelUnit As System.Windows.Forms.Label
@@ -187,7 +187,7 @@ Partial Class DlgTimer
         Me.ButtonOk.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ButtonOk.DialogResult = System.Windows.Forms.DialogResult.None
         Me.ButtonOk.Location = New System.Drawing.Point(145, 12)
-        Me.ButtonOk.Name = "OK_Button"
+        Me.ButtonOk.Name = "ButtonOk"
         Me.ButtonOk.Size = New System.Drawing.Size(67, 23)
         Me.ButtonOk.TabIndex = 1
         Me.ButtonOk.Text = "OK"
@@ -197,7 +197,7 @@ Partial Class DlgTimer
         Me.ButtonCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ButtonCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.ButtonCancel.Location = New System.Drawing.Point(145, 41)
-        Me.ButtonCancel.Name = "Cancel_Button"
+        Me.ButtonCancel.Name = "ButtonCancel"
         Me.ButtonCancel.Size = New System.Drawing.Size(67, 23)
         Me.ButtonCancel.TabIndex = 2
         Me.ButtonCancel.Text = "Abbrechen"
@@ -205,7 +205,7 @@ Partial Class DlgTimer
         'TextTimer
         '
         Me.TextTimer.Location = New System.Drawing.Point(20, 29)
-        Me.TextTimer.Name = "TextBox1"
+        Me.TextTimer.Name = "TextTimer"
         Me.TextTimer.Size = New System.Drawing.Size(74, 20)
         Me.TextTimer.TabIndex = 0
         '
@@ -213,7 +213,7 @@ Partial Class DlgTimer
         '
         Me.GroupTimer.Controls.Add(Me.TextTimer)
         Me.GroupTimer.Location = New System.Drawing.Point(12, 12)
-        Me.GroupTimer.Name = "GroupBox1"
+        Me.GroupTimer.Name = "GroupTimer"
         Me.GroupTimer.Size = New System.Drawing.Size(119, 71)
         Me.GroupTimer.TabIndex = 0
         Me.GroupTimer.TabStop = False

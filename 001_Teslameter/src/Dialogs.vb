@@ -8,8 +8,8 @@ Public Class DlgRelative
         ButtonOk.Text = My.Resources.FormStrings.ButtonOK
         ButtonCancel.Text = My.Resources.FormStrings.ButtonCancel
         CheckRelative.Text = My.Resources.FormStrings.RelativeEnabled
-        Label1.Text = My.Resources.FormStrings.RelativeValue & ":"
-        Button1.Text = My.Resources.FormStrings.RelativeCurrent
+        LabelRelative.Text = My.Resources.FormStrings.RelativeValue & ":"
+        ButtonCurrent.Text = My.Resources.FormStrings.RelativeCurrent
     End Sub
 
     Private Sub ButtonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOk.Click
@@ -19,7 +19,7 @@ Public Class DlgRelative
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub ButtonCurrent_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCurrent.Click
         Dim Value As Single
         ' Val only takes a period as decimal separator and stops at the first other character, so
         ' "1,234 T" becomes 1.234.
@@ -109,7 +109,7 @@ Public Class DlgTimer
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextTimer.KeyPress
+    Private Sub TextTimer_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextTimer.KeyPress
         If Not (e.KeyChar Like "[0-9]" Or e.KeyChar = vbBack) Then e.Handled = True
     End Sub
 

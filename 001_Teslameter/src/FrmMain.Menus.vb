@@ -115,7 +115,7 @@ Partial Public Class FrmMain
         Using dialog As New DlgRelative()
 
             dialog.CheckRelative.Checked = device.Relative
-            dialog.Button1.Visible = False
+            dialog.ButtonCurrent.Visible = False
 
             Dim value As Single
 
@@ -646,7 +646,7 @@ Partial Public Class FrmMain
 #End Region
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZero.Click
+    Private Sub ButtonZero_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZero.Click
         ' This is the same zeroing request as Settings > Zero.
         device.Zero = True
     End Sub
