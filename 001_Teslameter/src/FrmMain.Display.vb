@@ -62,7 +62,7 @@ Partial Public Class FrmMain
 
     Private Sub InitializeStatus()
         'Visibility
-        TimerList.Interval = CInt(My.Settings.TimerInterval)
+        TimerList.Interval = My.Settings.TimerInterval
         ShowList(My.Settings.ListVisible)
         'Fill Status Bar
         Dim c As Control

@@ -422,8 +422,7 @@ Public Class FH52
         If Not readSuspended Then
             device.Read()
         End If
-        Dim d As Single = CSng(device.FluxDensity() / µ0 / 100.0)
-        d = ToAmperePerCentimeter(device.FluxDensity)
+        Dim d As Single = ToAmperePerCentimeter(device.FluxDensity)
         ' The value in A/cm is the A/m value divided by 100: 1 mT gives 7.9577 A/cm, then 7.96 in
         ' the 13 mT range.
         Select Case device.GetRange()
@@ -602,7 +601,7 @@ Public Class FH52
         Dim s As String
         ' The format string rounds to the device's decimal places: 12.3456 with two places becomes
         ' "12.35".
-        s = CStr(Wert.ToString(sFormat(CInt(device.GetDecimalPlaces)))) 'Anzahl der Nachkommastellen
+        s = Wert.ToString(sFormat(CInt(device.GetDecimalPlaces))) 'Anzahl der Nachkommastellen
 
         ' The minus is taken off before padding so the spaces go between sign and digits: -1.5
         ' becomes "-  1.5" in DC mode. In AC mode no sign is written at all, so negative values
@@ -683,7 +682,7 @@ Public Class FH52
         Suffix = " " & Suffix
 
         Dim s As String
-        s = CStr(Wert.ToString(sFormat(CInt(device.GetDecimalPlaces)))) 'Anzahl der Nachkommastellen
+        s = Wert.ToString(sFormat(CInt(device.GetDecimalPlaces))) 'Anzahl der Nachkommastellen
 
         If s.Substring(0, 1) = "-" Then 'Negative Zahl?
             s = s.Remove(0, 1) 'Minuszeichen entfernen
@@ -758,7 +757,7 @@ Public Class FH52
         Suffix = " " & Suffix
 
         Dim s As String
-        s = CStr(Wert.ToString(sFormat(CInt(device.GetDecimalPlaces)))) 'Anzahl der Nachkommastellen
+        s = Wert.ToString(sFormat(CInt(device.GetDecimalPlaces))) 'Anzahl der Nachkommastellen
 
         If s.Substring(0, 1) = "-" Then 'Negative Zahl?
             s = s.Remove(0, 1) 'Minuszeichen entfernen
@@ -835,7 +834,7 @@ Public Class FH52
         Suffix = " " & Suffix
 
         Dim s As String
-        s = CStr(Wert.ToString(sFormat(CInt(device.GetDecimalPlaces)))) 'Anzahl der Nachkommastellen
+        s = Wert.ToString(sFormat(CInt(device.GetDecimalPlaces))) 'Anzahl der Nachkommastellen
 
         If s.Substring(0, 1) = "-" Then 'Negative Zahl?
             s = s.Remove(0, 1) 'Minuszeichen entfernen
@@ -1317,7 +1316,7 @@ Public Class FH52
         Dim result(119) As Single
         For i As Integer = 0 To 9
             tmp1 = device.GetMemory(CByte(i * &HC), &HC)
-            For j As Integer = 0 To CType(tmp1.Length - 1, Integer)
+            For j As Integer = 0 To tmp1.Length - 1
                 result(i * &HC + j) = tmp1(j)
             Next
         Next
