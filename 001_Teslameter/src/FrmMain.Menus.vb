@@ -669,12 +669,12 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub MnuMemoryRead_Click(sender As Object, e As EventArgs) Handles MnuSettingsMemoryRead.Click, MnuExtrasReadMemory.Click
-        Dim stuff As Single() = device.Memory()
-        For ie As Integer = 0 To stuff.Length - 1
+        Dim values As Single() = device.Memory()
+        For i As Integer = 0 To values.Length - 1
             ' Memory values are always listed in tesla, numbered from 1, whatever unit is
             ' selected. The format keeps 2 to 5 decimals with the current culture's separator; for
             ' example, 0.1234567 becomes "0.12346 T". An empty array adds nothing.
-            TextList.Text += (ie + 1).ToString() + vbTab + stuff(ie).ToString("0.00### T") + vbCrLf
+            TextList.Text += (i + 1).ToString() + vbTab + values(i).ToString("0.00### T") + vbCrLf
         Next
     End Sub
 

@@ -111,11 +111,11 @@ Module Methods
         ' Commands 0 to 3 open the help window at once; 4 and 5 only register the sender so that
         ' F1 opens help later. Any other value just updates the help file.
         Select Case command
-            Case 0 'Content
+            Case HelpMode.Content
                 Help.ShowHelp(Sender, helpProvider.HelpNamespace, HelpNavigator.TableOfContents)
-            Case 1 'Index
+            Case HelpMode.Index
                 Help.ShowHelp(Sender, helpProvider.HelpNamespace, HelpNavigator.Index)
-            Case 2 'Find > Help Files
+            Case HelpMode.Search 'Find > Help Files
                 Help.ShowHelp(Sender, helpProvider.HelpNamespace, HelpNavigator.Find, "")
             Case 3 'Nach Thema
                 Help.ShowHelp(Sender, helpProvider.HelpNamespace, HelpNavigator.Topic, Topic)
